@@ -37,7 +37,7 @@ Public Class Form1
         TrovaControlli(e.Graphics, Me)
 
         e.Graphics.DrawRectangle(Pens.Green, IntLeft, IntTop, Me.Width, Me.Height)
-        e.Graphics.FillRectangle(New SolidBrush(SystemColors.ActiveCaption), IntLeft, IntTop, Me.Width, 10)
+        e.Graphics.FillRectangle(SystemBrushes.ActiveCaption, IntLeft, IntTop, Me.Width, 10)
 
         ' Everything fits on one page.
         e.HasMorePages = False
@@ -106,11 +106,11 @@ Public Class Form1
 
             If chkControlloCheck.CheckState = CheckState.Checked Then
                 ' An Indeterminate state leaves the box empty.
-                grp.FillRectangle(New SolidBrush(Color.Blue), drwLocation.X + 2, drwLocation.Y + 2, 6, 6)
+                grp.FillRectangle(Brushes.Blue, drwLocation.X + 2, drwLocation.Y + 2, 6, 6)
             End If
 
             ' Starts the text 18 units in, past the box at 5 to 15.
-            grp.DrawString(CtrControllo.Text, Me.Font, New SolidBrush(Color.Black), Rettangolo.Left + 18, Rettangolo.Top)
+            grp.DrawString(CtrControllo.Text, Me.Font, Brushes.Black, Rettangolo.Left + 18, Rettangolo.Top)
         Else
 
             Dim drwFormat As StringFormat
@@ -120,7 +120,8 @@ Public Class Form1
             drwFormat.Alignment = Allienamento
 
             ' disegna il testo per altri controlli diversi da checkbox
-            grp.DrawString(CtrControllo.Text, Me.Font, New SolidBrush(Color.Black), Rettangolo, drwFormat)
+            grp.DrawString(CtrControllo.Text, Me.Font, Brushes.Black, Rettangolo, drwFormat)
+            drwFormat.Dispose()
         End If
 
 
