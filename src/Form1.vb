@@ -45,7 +45,7 @@ Public Class Form1
     End Sub
 
     Private Sub TrovaControlli(ByVal Grp As Graphics, ByVal CtrForm As Control)
-        Dim I As Integer
+        Dim i As Integer
         Dim j As Integer
         Dim CtrControllo As Control
 
@@ -75,20 +75,20 @@ Public Class Form1
         Next CtrControllo
     End Sub
 
-    Private Sub StampaControllo(ByVal BlnCheckbox As Boolean, ByVal blnDisegnaBordo As Boolean, ByVal ClrColoreBordo As Color, ByVal IntTopControllo As Integer, ByVal IntLeftControllo As Integer, ByVal CtrControllo As Control, ByVal grp As Graphics, ByVal Allienamento As StringAlignment)
-        Dim Renderer As Pen
+    Private Sub StampaControllo(ByVal BlnCheckbox As Boolean, ByVal blnDisegnaBordo As Boolean, ByVal ClrColoreBordo As Color, ByVal IntTopControllo As Integer, ByVal IntLeftControllo As Integer, ByVal CtrControllo As Control, ByVal grp As Graphics, ByVal Allineamento As StringAlignment)
+        Dim drwPen As Pen
         Dim Rettangolo As RectangleF
         Dim drwLocation As Point
         Dim chkControlloCheck As CheckBox
 
 
-        Renderer = New Pen(ClrColoreBordo)
+        drwPen = New Pen(ClrColoreBordo)
 
         Rettangolo = New RectangleF(CtrControllo.Left + IntLeftControllo, CtrControllo.Top + IntTopControllo, CtrControllo.Width, CtrControllo.Height)
 
 
         If blnDisegnaBordo Then
-            grp.DrawRectangle(Renderer, Rettangolo.Left, Rettangolo.Top, CtrControllo.Width, CtrControllo.Height)
+            grp.DrawRectangle(drwPen, Rettangolo.Left, Rettangolo.Top, CtrControllo.Width, CtrControllo.Height)
         End If
 
         If BlnCheckbox Then
@@ -102,7 +102,7 @@ Public Class Form1
             ' holds.
             chkControlloCheck = CtrControllo
 
-            grp.DrawRectangle(Renderer, drwLocation.X, drwLocation.Y, 10, 10)
+            grp.DrawRectangle(drwPen, drwLocation.X, drwLocation.Y, 10, 10)
 
             If chkControlloCheck.CheckState = CheckState.Checked Then
                 ' An Indeterminate state leaves the box empty.
@@ -117,7 +117,7 @@ Public Class Form1
 
             ' LineLimit shows only lines that fit whole inside the control's rectangle.
             drwFormat = New StringFormat(StringFormatFlags.LineLimit)
-            drwFormat.Alignment = Allienamento
+            drwFormat.Alignment = Allineamento
 
             ' disegna il testo per altri controlli diversi da checkbox
             grp.DrawString(CtrControllo.Text, Me.Font, Brushes.Black, Rettangolo, drwFormat)
@@ -125,6 +125,6 @@ Public Class Form1
         End If
 
 
-        Renderer.Dispose()
+        drwPen.Dispose()
     End Sub
 End Class
