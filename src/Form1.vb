@@ -21,7 +21,7 @@ Public Class Form1
             .Width = 640
             .Height = 480
             ' imposta il controller della stampante di default
-            m_pdcStampa.PrintController() = New StandardPrintController
+            m_pdcStampa.PrintController = New StandardPrintController
             .Document = m_pdcStampa     ' collega il componente della stampa
             .StartPosition = FormStartPosition.CenterScreen
             .ShowDialog(Me)             ' mostra l'anteprima di stampa
